@@ -1,0 +1,3 @@
+Public Class Alarm
+
+End Class
