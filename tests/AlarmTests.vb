@@ -35,6 +35,12 @@ Public Class AlarmTests
         timer.Start()
     End Sub
 
+    Private Sub LogIn(a As Global.Alarm.Alarm, password As String)
+        a.Btn_login.PerformClick()
+        Forms.Form_Login.TB_Password.Text = password
+        Forms.Form_Login.Btn_Accept.PerformClick()
+    End Sub
+
     Private Sub AssertLoggedOut(a As Global.Alarm.Alarm)
         Assert.Equal("登录", a.Btn_login.Text)
         Assert.Equal(SystemColors.Control, a.Btn_login.BackColor)
@@ -45,6 +51,67 @@ Public Class AlarmTests
     <Fact> Sub StartsLoggedOut()
         Run(Sub(a)
             Assert.True(a.Visible)
+            AssertLoggedOut(a)
+        End Sub)
+    End Sub
+
+    <Fact> Sub RightPasswordUnlocks()
+        Run(Sub(a)
+            LogIn(a, "123456")
+            Assert.Equal("登出", a.Btn_login.Text)
+            Assert.Equal(Color.Lime, a.Btn_login.BackColor)
+            Assert.True(a.GB_control.Enabled AndAlso a.GB_shutdown.Enabled AndAlso a.GB_Sy1.Enabled AndAlso a.GB_Sy2.Enabled)
+            Assert.True(a.Timer_Login.Enabled)
+            Assert.False(Forms.Form_Login.Visible)
+            Assert.Equal("", Forms.Form_Login.TB_Password.Text)
+        End Sub)
+    End Sub
+
+    <Fact> Sub WrongPasswordKeepsItLocked()
+        Run(Sub(a)
+            Dim caption As String = Nothing
+            Later(Sub()
+                Dim box = Application.OpenForms(2)
+                caption = box.Text
+                box.Close()
+            End Sub)
+            LogIn(a, "12345")
+            Assert.Equal("系统提示", caption)
+            AssertLoggedOut(a)
+            Assert.True(Forms.Form_Login.Visible)
+            Assert.Equal("", Forms.Form_Login.TB_Password.Text)
+        End Sub)
+    End Sub
+
+    <Fact> Sub CancelUnlocksNothing()
+        Run(Sub(a)
+            a.Btn_login.PerformClick()
+            Dim dialog = Forms.Form_Login
+            dialog.TB_Password.Text = "123456"
+            dialog.Btn_Cancel.PerformClick()
+            Assert.False(dialog.Visible)
+            AssertLoggedOut(a)
+            a.Btn_login.PerformClick()
+            Assert.True(Forms.Form_Login.Visible)
+        End Sub)
+    End Sub
+
+    <Fact> Sub LogoutButtonLocksAgain()
+        Run(Sub(a)
+            LogIn(a, "123456")
+            a.Btn_login.PerformClick()
+            AssertLoggedOut(a)
+        End Sub)
+    End Sub
+
+    <Fact> Sub TimerLogsOut()
+        Run(Sub(a)
+            LogIn(a, "123456")
+            a.Timer_Login.Interval = 1
+            Dim until = Now.AddSeconds(5)
+            Do While a.Btn_login.Text = "登出" AndAlso Now < until
+                Application.DoEvents()
+            Loop
             AssertLoggedOut(a)
         End Sub)
     End Sub
