@@ -6,7 +6,7 @@ Public Class Form_Login
     ''' </summary>
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Accept.Click
 
-        If Me.TB_Password.Text = "123456" Then
+        If String.Equals(Me.TB_Password.Text, Configuration.ConfigurationManager.AppSettings("Password")) Then
             My.Forms.Alarm.Btn_login.BackColor = Color.Lime
             My.Forms.Alarm.Btn_login.Text = "登出"
             My.Forms.Alarm.GB_control.Enabled = True

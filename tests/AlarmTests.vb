@@ -57,7 +57,7 @@ Public Class AlarmTests
 
     <Fact> Sub RightPasswordUnlocks()
         Run(Sub(a)
-            LogIn(a, "123456")
+            LogIn(a, "654321")
             Assert.Equal("登出", a.Btn_login.Text)
             Assert.Equal(Color.Lime, a.Btn_login.BackColor)
             Assert.True(a.GB_control.Enabled AndAlso a.GB_shutdown.Enabled AndAlso a.GB_Sy1.Enabled AndAlso a.GB_Sy2.Enabled)
@@ -87,7 +87,7 @@ Public Class AlarmTests
         Run(Sub(a)
             a.Btn_login.PerformClick()
             Dim dialog = Forms.Form_Login
-            dialog.TB_Password.Text = "123456"
+            dialog.TB_Password.Text = "654321"
             dialog.Btn_Cancel.PerformClick()
             Assert.False(dialog.Visible)
             AssertLoggedOut(a)
@@ -98,7 +98,7 @@ Public Class AlarmTests
 
     <Fact> Sub LogoutButtonLocksAgain()
         Run(Sub(a)
-            LogIn(a, "123456")
+            LogIn(a, "654321")
             a.Btn_login.PerformClick()
             AssertLoggedOut(a)
         End Sub)
@@ -106,7 +106,7 @@ Public Class AlarmTests
 
     <Fact> Sub TimerLogsOut()
         Run(Sub(a)
-            LogIn(a, "123456")
+            LogIn(a, "654321")
             a.Timer_Login.Interval = 1
             Dim until = Now.AddSeconds(5)
             Do While a.Btn_login.Text = "登出" AndAlso Now < until
