@@ -29,7 +29,6 @@ Partial Class Alarm
         'Btn_login
         '
         Me.Btn_login.Location = New System.Drawing.Point(12, 12)
-        Me.Btn_login.Name = "Btn_login"
         Me.Btn_login.Size = New System.Drawing.Size(89, 33)
         Me.Btn_login.Text = "登录"
         Me.Btn_login.UseVisualStyleBackColor = True
@@ -38,7 +37,6 @@ Partial Class Alarm
         '
         Me.GB_control.Enabled = False
         Me.GB_control.Location = New System.Drawing.Point(12, 60)
-        Me.GB_control.Name = "GB_control"
         Me.GB_control.Size = New System.Drawing.Size(200, 100)
         Me.GB_control.Text = "控制"
         '
@@ -46,7 +44,6 @@ Partial Class Alarm
         '
         Me.GB_shutdown.Enabled = False
         Me.GB_shutdown.Location = New System.Drawing.Point(228, 60)
-        Me.GB_shutdown.Name = "GB_shutdown"
         Me.GB_shutdown.Size = New System.Drawing.Size(200, 100)
         Me.GB_shutdown.Text = "关机"
         '
@@ -54,7 +51,6 @@ Partial Class Alarm
         '
         Me.GB_Sy1.Enabled = False
         Me.GB_Sy1.Location = New System.Drawing.Point(12, 176)
-        Me.GB_Sy1.Name = "GB_Sy1"
         Me.GB_Sy1.Size = New System.Drawing.Size(200, 100)
         Me.GB_Sy1.Text = "系统1"
         '
@@ -62,7 +58,6 @@ Partial Class Alarm
         '
         Me.GB_Sy2.Enabled = False
         Me.GB_Sy2.Location = New System.Drawing.Point(228, 176)
-        Me.GB_Sy2.Name = "GB_Sy2"
         Me.GB_Sy2.Size = New System.Drawing.Size(200, 100)
         Me.GB_Sy2.Text = "系统2"
         '
@@ -80,7 +75,6 @@ Partial Class Alarm
         Me.Controls.Add(Me.GB_shutdown)
         Me.Controls.Add(Me.GB_control)
         Me.Controls.Add(Me.Btn_login)
-        Me.Name = "Alarm"
         Me.StartPosition = System.Windows.Forms.FormStartPosition.CenterScreen
         Me.Text = "报警"
         Me.ResumeLayout(False)
