@@ -4,7 +4,7 @@ Public Class Form_Login
     ''' <summary>
     ''' Also runs on Enter, because Btn_Accept is the form's AcceptButton.
     ''' </summary>
-    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Accept.Click
+    Private Sub Btn_Accept_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Btn_Accept.Click
 
         If String.Equals(Me.TB_Password.Text, Configuration.ConfigurationManager.AppSettings("Password")) Then
             My.Forms.Alarm.Btn_login.BackColor = Color.Lime
